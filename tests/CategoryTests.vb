@@ -1,0 +1,37 @@
+Public Class CategoryTests
+
+    Public Sub New()
+        CatalogStandIn.Use()
+        IO.File.WriteAllLines("UserInfo.ini", {"t=tag-22", "dev_t=TOKEN1", "f=xml"})
+    End Sub
+
+    <Fact>
+    Public Sub ExtractListsSubCategoriesOfTheTickedCategory()
+        Using form As frmCMain = UserInfoTests.ShowMain(), answerer As New MsgBoxAnswerer(DialogResult.Yes)
+            form.ckbooks_jp.Checked = True
+            form.btnSearch.PerformClick()
+            Assert.Equal({"466284-文学・評論", "466282-ビジネス・経済", "466298-コンピュータ・IT"}, form.nodeList.Items.Cast(Of String)())
+            Assert.Equal({"AwsSearch", "AwsSearch"}, answerer.Captions)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExtractFromAnUnknownCategoryShowsTheError()
+        Using form As frmCMain = UserInfoTests.ShowMain(), answerer As New MsgBoxAnswerer(DialogResult.Yes)
+            form.txtUri.Text = "http://www.amazon.co.jp/b/?ie=UTF8&node=1"
+            form.btnSearch.PerformClick()
+            Assert.Empty(form.nodeList.Items)
+            Assert.Equal({"AwsSearch", "AmazonAutoLinker"}, answerer.Captions)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingASubCategoryFillsItsCode()
+        Using form As frmCMain = UserInfoTests.ShowMain()
+            form.nodeList.Items.AddRange({"466284-文学・評論", "466282-ビジネス・経済"})
+            form.nodeList.SelectedIndex = 1
+            Assert.Equal("466282", form.txt_BrowseNodeSearch.Text)
+        End Using
+    End Sub
+
+End Class
