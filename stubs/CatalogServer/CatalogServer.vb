@@ -19,7 +19,7 @@ Public Module CatalogServer
 
     Public Function Main(ByVal args() As String) As Integer
         Start(CInt(args(0)), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "catalog.xml"))
-        Console.WriteLine("Serving on 127.0.0.1:" & args(0))
+        Console.WriteLine("Serving on port " & args(0))
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
         Return 0
     End Function
