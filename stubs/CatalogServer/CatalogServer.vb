@@ -28,15 +28,14 @@ Public Module CatalogServer
     ''' Listens at the port and answers on a background thread. Mono's HttpListener matches a
     ''' proxied request by the host of its full URL, so the prefix takes any host.
     ''' </summary>
-    Public Function Start(ByVal port As Integer, ByVal catalogPath As String) As HttpListener
+    Public Sub Start(ByVal port As Integer, ByVal catalogPath As String)
         Dim catalog As XElement = XElement.Load(catalogPath)
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://*:" & port & "/")
         listener.Start()
         Dim worker As New Threading.Thread(Sub() Serve(listener, catalog)) With {.IsBackground = True}
         worker.Start()
-        Return listener
-    End Function
+    End Sub
 
     Private Sub Serve(ByVal listener As HttpListener, ByVal catalog As XElement)
         While listener.IsListening
