@@ -103,7 +103,8 @@ Public Module CatalogServer
     Private Function ProductReply(ByVal catalog As XElement, ByVal query As Specialized.NameValueCollection) As String
         Dim products As IEnumerable(Of XElement) = catalog.Elements("Product")
         If First(query, "BlendedSearch") Is Nothing Then
-            products = products.Where(Function(p) p.@mode = First(query, "mode"))
+            Dim mode As String = First(query, "mode")
+            products = products.Where(Function(p) p.@mode = mode)
         End If
         For Each search As String In Searches.Keys
             Dim value As String = First(query, search)
@@ -121,9 +122,10 @@ Public Module CatalogServer
         End Select
         Dim page As Integer = Math.Max(1, CInt(Val(First(query, "page"))))
         Dim lite As Boolean = First(query, "type") = "lite"
+        Dim tag As String = First(query, "t")
         Dim details As List(Of XElement) = products.Skip((page - 1) * PageSize).Take(PageSize).Select(
             Function(p) New XElement("Details",
-                New XAttribute("url", "http://www.amazon.co.jp/dp/" & p.<Asin>.Value & "/?tag=" & First(query, "t")),
+                New XAttribute("url", "http://www.amazon.co.jp/dp/" & p.<Asin>.Value & "/?tag=" & tag),
                 p.Elements().Where(Function(e) If(lite, LiteFields.Contains(e.Name.LocalName), Not HiddenFields.Contains(e.Name.LocalName))))).ToList()
         Dim reply As New XElement("ProductInfo", details)
         If details.Count = 0 Then
