@@ -15,7 +15,8 @@ Imports System.Xml.Xsl
 Public Class frmCMain
 
     ''' <summary>
-    ''' This is the executable path cut just before "AmazonAutoLinker", so it ends with a separator.
+    ''' This is the executable path cut just before its last "AmazonAutoLinker", so it ends with a
+    ''' separator.
     ''' Only the browser uses it, so it must point to the folder the relative "output.htm" writes go
     ''' to.
     ''' </summary>
@@ -41,8 +42,9 @@ Public Class frmCMain
 		End If
 		strPath = System.Windows.Forms.Application.ExecutablePath
 		' The executable path must contain "AmazonAutoLinker", or a is 0 and Left gets -1 and
-		' throws. Example: "C:\Tools\AmazonAutoLinker\bin\x.exe" gives "C:\Tools\".
-		Dim a As Integer = InStr(1, strPath, "AmazonAutoLinker")
+		' throws. Example: "C:\Tools\AmazonAutoLinker\bin\AmazonAutoLinker.exe" gives
+		' "C:\Tools\AmazonAutoLinker\bin\".
+		Dim a As Integer = InStrRev(strPath, "AmazonAutoLinker")
 		strPath = Microsoft.VisualBasic.Left(strPath, a - 1)
 
 		'---------------------------------------------------

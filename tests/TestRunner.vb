@@ -8,8 +8,7 @@ Imports Xunit.Runners
 Public Module TestRunner
 
     Public Function Main() As Integer
-        Dim exe As String = Application.ExecutablePath
-        IO.Directory.SetCurrentDirectory(Left(exe, InStr(exe, "AmazonAutoLinker") - 1))
+        IO.Directory.SetCurrentDirectory(Application.StartupPath)
         Dim passed As Integer
         Dim failed As Integer
         Dim finished As New Threading.ManualResetEvent(False)
