@@ -28,7 +28,7 @@ Public Class clsRAS
 
     '*** RAS functions
     Public Const ERROR_SUCCESS As Integer = 0
-    Public Const ERROR_INVALID_PARAMETER As Integer = 135
+    Public Const ERROR_INVALID_PARAMETER As Integer = 87
 
     Public mlConnection As Integer
 End Class
