@@ -136,18 +136,23 @@ Public Class frmCMain
 		Dim ftype As Boolean
 		ftype = False
 
-		' The category links are read only from the span that starts at this marker. ep is its
-		' closing "</span>", and "node=" links after it are not taken.
+		' The category links are read only from the span that starts at this marker, and a page
+		' without it lists none. ep is its closing "</span>", and "node=" links after it are not
+		' taken.
 		chk = "eyebrow-upper-right-corner" 'トップページリンク開始文字
 		sp = InStr(1, BrNode, chk)
-		ep = InStr(sp, BrNode, "</span>")
+		If sp = 0 Then
+			ftype = True
+		Else
+			ep = InStr(sp, BrNode, "</span>")
+		End If
 
 		While ftype = False
 			chk = "node="
 			sp = InStr(sp, BrNode, chk)
 
-			' Stops at the first "node=" that lies past the end of the span.
-			If ep < sp Then
+			' Stops at the first "node=" that lies past the end of the span, or when none is left.
+			If ep < sp Or sp = 0 Then
 				ftype = True
 				Exit While
 			End If

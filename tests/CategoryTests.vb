@@ -16,6 +16,17 @@ Public Class CategoryTests
     End Sub
 
     <Fact>
+    Public Sub ExtractFromAPageWithoutTheCategorySpanListsNothing()
+        Using form As frmCMain = UserInfoTests.ShowMain(), answerer As New MsgBoxAnswerer(DialogResult.Yes)
+            form.txtUri.Text = "http://xml-jp.amznxslt.com/onca/xml3?mode=books-jp&KeywordSearch=猫"
+            form.btnSearch.PerformClick()
+            Assert.Contains("<Asin>4000000022</Asin>", form.txtNode.Text)
+            Assert.Empty(form.nodeList.Items)
+            Assert.Equal({"AwsSearch", "AwsSearch"}, answerer.Captions)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExtractFromAnUnknownCategoryShowsTheError()
         Using form As frmCMain = UserInfoTests.ShowMain(), answerer As New MsgBoxAnswerer(DialogResult.Yes)
             form.txtUri.Text = "http://www.amazon.co.jp/b/?ie=UTF8&node=1"
