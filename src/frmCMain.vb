@@ -330,7 +330,7 @@ Public Class frmCMain
 			ckhpc_jp.Checked = False
 			ckwatch.Checked = False
 
-			Me.txtUri.Text = "http://www.amazon.co.jp/b/249-3449629-8379505?ie=UTF8&node=52033011"
+			Me.txtUri.Text = "http://www.amazon.co.jp/b/249-3449629-8379505?ie=UTF8&node=701040"
 		End If
 	End Sub
 
@@ -370,7 +370,7 @@ Public Class frmCMain
 			ckhpc_jp.Checked = False
 			ckwatch.Checked = False
 
-			Me.txtUri.Text = "http://www.amazon.co.jp/b/249-3449629-8379505?ie=UTF8&node=52033011"
+			Me.txtUri.Text = "http://www.amazon.co.jp/b/249-3449629-8379505?ie=UTF8&node=561972"
 		End If
 	End Sub
 

@@ -5,12 +5,15 @@ Public Class CategoryTests
         IO.File.WriteAllLines("UserInfo.ini", {"t=tag-22", "dev_t=TOKEN1", "f=xml"})
     End Sub
 
-    <Fact>
-    Public Sub ExtractListsSubCategoriesOfTheTickedCategory()
+    <Theory>
+    <InlineData("ckbooks_jp", "466284-文学・評論", "466282-ビジネス・経済", "466298-コンピュータ・IT")>
+    <InlineData("ckclassical_jp", "701042-交響曲", "701044-協奏曲")>
+    <InlineData("ckvhs_jp", "561974-アニメ", "561976-ドキュメンタリー")>
+    Public Sub ExtractListsSubCategoriesOfTheTickedCategory(ByVal box As String, ByVal ParamArray expected() As String)
         Using form As frmCMain = UserInfoTests.ShowMain(), answerer As New MsgBoxAnswerer(DialogResult.Yes)
-            form.ckbooks_jp.Checked = True
+            CType(form.Controls.Find(box, True).Single(), CheckBox).Checked = True
             form.btnSearch.PerformClick()
-            Assert.Equal({"466284-文学・評論", "466282-ビジネス・経済", "466298-コンピュータ・IT"}, form.nodeList.Items.Cast(Of String)())
+            Assert.Equal(expected, form.nodeList.Items.Cast(Of String)())
             Assert.Equal({"AwsSearch", "AwsSearch"}, answerer.Captions)
         End Using
     End Sub
