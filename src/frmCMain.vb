@@ -641,12 +641,12 @@ Public Class frmCMain
 
 		'キーワード
 		If txt_KeywordSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&KeywordSearch=" & txt_KeywordSearch.Text
+			txtUri.Text = txtUri.Text & "&KeywordSearch=" & Uri.EscapeDataString(txt_KeywordSearch.Text)
 		End If
 
 		'全商品対象キーワード
 		If txt_BlendedSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&BlendedSearch=" & txt_BlendedSearch.Text
+			txtUri.Text = txtUri.Text & "&BlendedSearch=" & Uri.EscapeDataString(txt_BlendedSearch.Text)
 		End If
 
 		'ウィッシュリスト
@@ -661,27 +661,27 @@ Public Class frmCMain
 
 		'俳優・女優
 		If txt_ActorSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&ActorSearch=" & txt_ActorSearch.Text
+			txtUri.Text = txtUri.Text & "&ActorSearch=" & Uri.EscapeDataString(txt_ActorSearch.Text)
 		End If
 
 		'アーティスト
 		If txt_ArtistSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&ArtistSearch=" & txt_ArtistSearch.Text
+			txtUri.Text = txtUri.Text & "&ArtistSearch=" & Uri.EscapeDataString(txt_ArtistSearch.Text)
 		End If
 
 		'著者
 		If txt_AuthorSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&AuthorSearch=" & txt_AuthorSearch.Text
+			txtUri.Text = txtUri.Text & "&AuthorSearch=" & Uri.EscapeDataString(txt_AuthorSearch.Text)
 		End If
 
 		'監督
 		If txt_DirectorSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&DirectorSearch=" & txt_DirectorSearch.Text
+			txtUri.Text = txtUri.Text & "&DirectorSearch=" & Uri.EscapeDataString(txt_DirectorSearch.Text)
 		End If
 
 		'販売元
 		If txt_ManufacturerSearch.Text <> "" Then
-			txtUri.Text = txtUri.Text & "&ManufacturerSearch=" & txt_ManufacturerSearch.Text
+			txtUri.Text = txtUri.Text & "&ManufacturerSearch=" & Uri.EscapeDataString(txt_ManufacturerSearch.Text)
 		End If
 
 		' Paints the finished URI before the blocking download below.
