@@ -38,7 +38,7 @@ Public Class frmCMain
 		' Dials only when no connection is reported. A failed dial shows up later as an exception
 		' from the download.
 		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", 32768, wilto.mlConnection, 0)
+			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
 		End If
 		strPath = System.Windows.Forms.Application.ExecutablePath
 		' The executable path must contain "AmazonAutoLinker", or a is 0 and Left gets -1 and
@@ -105,7 +105,7 @@ Public Class frmCMain
 		Dim wilto As New clsRAS
 
 		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", 32768, wilto.mlConnection, 0)
+			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
 		End If
 
 		Dim BrNode As String
@@ -699,7 +699,7 @@ Public Class frmCMain
 		Dim wilto As New clsRAS
 
 		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", 32768, wilto.mlConnection, 0)
+			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
 		End If
 		Dim xml As String
 
