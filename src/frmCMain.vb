@@ -31,14 +31,14 @@ Public Class frmCMain
 #Region "Windows.NET"
 
     Private Sub frmCMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		Dim hide As Integer
-		Dim ix As Long
-		Dim wilto As New clsRAS
+		Dim dialResult As Integer
+		Dim connectionFlags As Long
+		Dim ras As New clsRAS
 
 		' Dials only when no connection is reported. A failed dial shows up later as an exception
 		' from the download.
-		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
+		If clsRAS.InternetGetConnectedState(connectionFlags, 0) = False Then
+			dialResult = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, ras.mlConnection, 0)
 		End If
 		strPath = System.Windows.Forms.Application.ExecutablePath
 		' The executable path must contain "AmazonAutoLinker", or a is 0 and Left gets -1 and
@@ -91,21 +91,21 @@ Public Class frmCMain
 	End Sub
 
 	Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-		Dim yo As MsgBoxResult
-		yo = MsgBox("商品ジャンルの小分類コードを抽出しますか？          ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "AwsSearch")
+		Dim answer As MsgBoxResult
+		answer = MsgBox("商品ジャンルの小分類コードを抽出しますか？          ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "AwsSearch")
 
-		If yo = MsgBoxResult.No Then
+		If answer = MsgBoxResult.No Then
 			Return
 		End If
 
-		Dim hide As Integer
-		Dim ix As Long
+		Dim dialResult As Integer
+		Dim connectionFlags As Long
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 		nodeList.Items.Clear()
-		Dim wilto As New clsRAS
+		Dim ras As New clsRAS
 
-		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
+		If clsRAS.InternetGetConnectedState(connectionFlags, 0) = False Then
+			dialResult = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, ras.mlConnection, 0)
 		End If
 
 		Dim BrNode As String
@@ -532,10 +532,10 @@ Public Class frmCMain
 	Private Sub SearchGo()
 		Dim i_sp As Integer
 
-		Dim yo As MsgBoxResult
-		yo = MsgBox("リンク作成を行います。                      ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "AwsSearch")
+		Dim answer As MsgBoxResult
+		answer = MsgBox("リンク作成を行います。                      ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "AwsSearch")
 
-		If yo = MsgBoxResult.No Then
+		If answer = MsgBoxResult.No Then
 			Return
 		End If
 
@@ -693,13 +693,13 @@ Public Class frmCMain
 		txtNode.Text = ""
 		txtNode.Refresh()
 
-		Dim hide As Integer
-		Dim ix As Long
+		Dim dialResult As Integer
+		Dim connectionFlags As Long
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-		Dim wilto As New clsRAS
+		Dim ras As New clsRAS
 
-		If clsRAS.InternetGetConnectedState(ix, 0) = False Then
-			hide = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, wilto.mlConnection, 0)
+		If clsRAS.InternetGetConnectedState(connectionFlags, 0) = False Then
+			dialResult = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, ras.mlConnection, 0)
 		End If
 		Dim xml As String
 
