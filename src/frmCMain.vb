@@ -195,7 +195,6 @@ Public Class frmCMain
 		Dim ftype As Boolean
 		ftype = False
 		Dim work As String = ""
-		Dim aws As String
 
 		While ftype = False
 			ep = InStr(sp, srChr, "&#")
@@ -207,8 +206,7 @@ Public Class frmCMain
 			sp = InStr(ep, srChr, ";")
 			work = work & ChrW(CInt(Mid(srChr, ep + 2, sp - (ep + 2))))
 		End While
-		aws = work
-		Return aws
+		Return work
 	End Function
 
 	Private Sub ckbooks_jp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbooks_jp.CheckedChanged
