@@ -174,11 +174,11 @@ Public Class frmCMain
 
 			chk = "<"
 			eline = InStr(sp, BrNode, chk)
-			Dim Chr As String
-			Chr = GetChrW(Mid(BrNode, sp, eline - sp))
+			Dim nodeName As String
+			nodeName = GetChrW(Mid(BrNode, sp, eline - sp))
 			' Items are "code-label". nodeList_SelectedIndexChanged splits at the first "-", so
 			' the code part must not contain one.
-			nodeList.Items.Add(Node & "-" & Chr)
+			nodeList.Items.Add(Node & "-" & nodeName)
 
 		End While
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -800,7 +800,7 @@ Public Class frmCMain
 
 	Private Sub MakeOutput(ByVal msg As String)
 		Dim sp As Integer = 1
-		Dim ep As String
+		Dim asin As String
 		Dim chk As String
 		Dim startline As Integer
 		Dim endline As Integer
@@ -834,14 +834,14 @@ Public Class frmCMain
 			sp = InStr(startline, msg, chk)
 
 			' 6 is the length of "<Asin>". Example: "<Asin>X1</Asin>" gives "X1".
-			ep = Mid(msg, startline + 6, sp - (startline + 6))
+			asin = Mid(msg, startline + 6, sp - (startline + 6))
 
 			Dim w As String
 			w = "<iframe src=" & Chr(34)
 			w = w & "http://rcm-jp.amazon.co.jp/e/cm?t="
 			' The tag comes from txt_t as it stands at search time, whether or not it has been
 			' saved.
-			w = w & txt_t.Text & "&o=9&p=8&l=as1&asins=" & ep
+			w = w & txt_t.Text & "&o=9&p=8&l=as1&asins=" & asin
 			w = w & "&fc1=000000&IS2=1&lt1=_blank&lc1=0000FF&bc1=000000&bg1=FFFFFF&f=ifr "
 			w = w & Chr(34) & " style=" & Chr(34) & "width:120px;height:240px;" & Chr(34)
 			w = w & " scrolling=" & Chr(34) & "no" & Chr(34) & " marginwidth="
