@@ -41,11 +41,11 @@ Public Class frmCMain
 			dialResult = clsRAS.InternetDial(Me.Handle, "sdsds", clsRAS.DialUpOptions.INTERNET_DIAL_UNATTENDED, ras.mlConnection, 0)
 		End If
 		strPath = System.Windows.Forms.Application.ExecutablePath
-		' The executable path must contain "AmazonAutoLinker", or a is 0 and Left gets -1 and
+		' The executable path must contain "AmazonAutoLinker", or nameAt is 0 and Left gets -1 and
 		' throws. Example: "C:\Tools\AmazonAutoLinker\bin\AmazonAutoLinker.exe" gives
 		' "C:\Tools\AmazonAutoLinker\bin\".
-		Dim a As Integer = InStrRev(strPath, "AmazonAutoLinker")
-		strPath = Microsoft.VisualBasic.Left(strPath, a - 1)
+		Dim nameAt As Integer = InStrRev(strPath, "AmazonAutoLinker")
+		strPath = Microsoft.VisualBasic.Left(strPath, nameAt - 1)
 
 		'---------------------------------------------------
 		' ユーザ情報の読み込み
