@@ -133,8 +133,8 @@ Public Class frmCMain
 		Dim sp As Integer
 		Dim ep As Integer
 		Dim eline As Integer
-		Dim ftype As Boolean
-		ftype = False
+		Dim finished As Boolean
+		finished = False
 
 		' The category links are read only from the span that starts at this marker, and a page
 		' without it lists none. ep is its closing "</span>", and "node=" links after it are not
@@ -142,18 +142,18 @@ Public Class frmCMain
 		chk = "eyebrow-upper-right-corner" 'トップページリンク開始文字
 		sp = InStr(1, BrNode, chk)
 		If sp = 0 Then
-			ftype = True
+			finished = True
 		Else
 			ep = InStr(sp, BrNode, "</span>")
 		End If
 
-		While ftype = False
+		While finished = False
 			chk = "node="
 			sp = InStr(sp, BrNode, chk)
 
 			' Stops at the first "node=" that lies past the end of the span, or when none is left.
 			If ep < sp Or sp = 0 Then
-				ftype = True
+				finished = True
 				Exit While
 			End If
 
@@ -168,7 +168,7 @@ Public Class frmCMain
 			' the next "<". Moving sp here makes the next search begin past this link.
 			sp = InStr(sp, BrNode, chk)
 			If sp = 0 Then
-				ftype = True
+				finished = True
 				Exit While
 			End If
 
@@ -192,14 +192,14 @@ Public Class frmCMain
 	Private Function GetChrW(ByVal srChr As String) As String
 		Dim sp As Integer = 1
 		Dim ep As Integer
-		Dim ftype As Boolean
-		ftype = False
+		Dim finished As Boolean
+		finished = False
 		Dim work As String = ""
 
-		While ftype = False
+		While finished = False
 			ep = InStr(sp, srChr, "&#")
 			If ep = 0 Then
-				ftype = True
+				finished = True
 				Exit While
 			End If
 
@@ -804,8 +804,8 @@ Public Class frmCMain
 		Dim chk As String
 		Dim startline As Integer
 		Dim endline As Integer
-		Dim ftype As Boolean
-		ftype = False
+		Dim finished As Boolean
+		finished = False
 
 		Dim f_htm As String = "output.htm"
 
@@ -820,12 +820,12 @@ Public Class frmCMain
 		' If "</ProductInfo>" is missing, endline is 0 and the loop ends before any link.
 		endline = InStr(startline, msg, "</ProductInfo>")
 
-		While ftype = False
+		While finished = False
 			chk = "<Asin>"
 			startline = InStr(sp, msg, chk)
 
 			If endline < startline Or startline = 0 Then
-				ftype = True
+				finished = True
 				Exit While
 			End If
 
